@@ -1,0 +1,38 @@
+Public Class DiagramForm
+
+    Dim u As Graphics = Me.CreateGraphics() 'Form als Zeichenfläche
+
+    Dim myPen As Pen = New Pen(Color.FromArgb(255, 34, 255, 0), 2) 'Rot,Grün,Blau, Linienstärke
+    Dim stift As Pen = New Pen(Color.Red, 2)
+
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim a, b, x1, x2, x3, y1, y2, y3 As Integer
+        x1 = 10
+        y1 = 10
+        y2 = 10
+
+        For b = 0 To 19
+            x3 = x1
+            y3 = y1 + b * 5
+
+
+            ' Green = b*13 peaks at 247 for b = 19, inside the 0-255 range.
+            myPen = New Pen(Color.FromArgb(255, 34, b * 13, 0), 2)
+
+            For a = 0 To 17
+                x2 = x1 + a * 20
+                ' Each curve is a parabola shifted down 5 pixels per b.
+                y2 = y1 + a * a + b * 5
+
+                u.DrawLine(myPen, x3, y3, x2, y2)
+                x3 = x2
+                y3 = y2
+
+            Next
+
+        Next
+
+    End Sub
+
+End Class
