@@ -22,7 +22,17 @@ Partial Class DiagramForm
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.SuspendLayout()
+        ' 
+        ' Button1
+        ' 
+        Me.Button1.Location = New System.Drawing.Point(12, 227)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(75, 23)
+        Me.Button1.TabIndex = 0
+        Me.Button1.Text = "Button1"
+        Me.Button1.UseVisualStyleBackColor = True
         ' 
         ' DiagramForm
         ' 
@@ -30,10 +40,12 @@ Partial Class DiagramForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Gray
         Me.ClientSize = New System.Drawing.Size(284, 262)
+        Me.Controls.Add(Me.Button1)
         Me.Location = New System.Drawing.Point(700, 100)
         Me.Name = "DiagramForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "SWR-Verlauf"
         Me.ResumeLayout(False)
     End Sub
+    Friend WithEvents Button1 As System.Windows.Forms.Button
 End Class

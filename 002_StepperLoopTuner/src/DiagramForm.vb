@@ -6,7 +6,7 @@ Public Class DiagramForm
     Dim stift As Pen = New Pen(Color.Red, 2)
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim a, b, x1, x2, x3, y1, y2, y3 As Integer
         x1 = 10
         y1 = 10
