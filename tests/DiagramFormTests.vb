@@ -18,6 +18,28 @@ Public Class DiagramFormTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Button1AndClosingReleaseThePensAndTheGraphics()
+        Dim lastPen As Pen, u As Graphics
+        Using form As New Global.StepperLoopTuner.DiagramForm
+            form.Show()
+            PumpEvents()
+            form.Button1.PerformClick()
+            Dim firstPen As Pen = DirectCast(FieldOf(form, "myPen"), Pen)
+            form.Button1.PerformClick()
+            lastPen = DirectCast(FieldOf(form, "myPen"), Pen)
+            u = DirectCast(FieldOf(form, "u"), Graphics)
+            Assert.Throws(Of ArgumentException)(Function() firstPen.Width)
+            Assert.Equal(2.0F, lastPen.Width)
+        End Using
+        Assert.Throws(Of ArgumentException)(Function() lastPen.Width)
+        Assert.Throws(Of ArgumentException)(Sub() u.DrawLine(Pens.Black, 0, 0, 1, 1))
+    End Sub
+
+    Private Shared Function FieldOf(form As Form, name As String) As Object
+        Return GetType(Global.StepperLoopTuner.DiagramForm).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+    End Function
+
     Private Shared Sub PumpEvents()
         For i As Integer = 1 To 20
             Application.DoEvents()

@@ -2,12 +2,17 @@
 Partial Class DiagramForm
     Inherits System.Windows.Forms.Form
 
-    'Form overrides dispose to clean up the component list.
+    'Form overrides dispose to clean up the component list, the Graphics and the pens.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
+            End If
+            If disposing Then
+                u.Dispose()
+                myPen.Dispose()
+                stift.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)

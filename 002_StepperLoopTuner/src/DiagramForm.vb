@@ -17,6 +17,7 @@ Public Class DiagramForm
             y3 = y1 + b * 5
 
 
+            myPen.Dispose()
             ' Green = b*13 peaks at 247 for b = 19, inside the 0-255 range.
             myPen = New Pen(Color.FromArgb(255, 34, b * 13, 0), 2)
 
