@@ -2,7 +2,7 @@
 Partial Class DiagramForm
     Inherits System.Windows.Forms.Form
 
-    'Form overrides dispose to clean up the component list, the Graphics and the pens.
+    'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
