@@ -10,7 +10,7 @@ Partial Class DiagramForm
                 components.Dispose()
             End If
             If disposing Then
-                u.Dispose()
+                canvas.Dispose()
                 myPen.Dispose()
                 stift.Dispose()
             End If

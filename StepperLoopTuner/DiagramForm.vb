@@ -1,6 +1,6 @@
 Public Class DiagramForm
 
-    Dim u As Graphics = Me.CreateGraphics() 'Form als Zeichenfläche
+    Dim canvas As Graphics = Me.CreateGraphics() 'Form als Zeichenfläche
 
     Dim myPen As Pen = New Pen(Color.FromArgb(255, 34, 255, 0), 2) 'Rot,Grün,Blau, Linienstärke
     Dim stift As Pen = New Pen(Color.Red, 2)
@@ -26,7 +26,7 @@ Public Class DiagramForm
                 ' Each curve is a parabola shifted down 5 pixels per b.
                 y2 = y1 + a * a + b * 5
 
-                u.DrawLine(myPen, x3, y3, x2, y2)
+                canvas.DrawLine(myPen, x3, y3, x2, y2)
                 x3 = x2
                 y3 = y2
 

@@ -20,7 +20,7 @@ Public Class DiagramFormTests
 
     <Fact>
     Public Sub Button1AndClosingReleaseThePensAndTheGraphics()
-        Dim lastPen As Pen, u As Graphics
+        Dim lastPen As Pen, canvas As Graphics
         Using form As New Global.StepperLoopTuner.DiagramForm
             form.Show()
             PumpEvents()
@@ -28,12 +28,12 @@ Public Class DiagramFormTests
             Dim firstPen As Pen = DirectCast(FieldOf(form, "myPen"), Pen)
             form.Button1.PerformClick()
             lastPen = DirectCast(FieldOf(form, "myPen"), Pen)
-            u = DirectCast(FieldOf(form, "u"), Graphics)
+            canvas = DirectCast(FieldOf(form, "canvas"), Graphics)
             Assert.Throws(Of ArgumentException)(Function() firstPen.Width)
             Assert.Equal(2.0F, lastPen.Width)
         End Using
         Assert.Throws(Of ArgumentException)(Function() lastPen.Width)
-        Assert.Throws(Of ArgumentException)(Sub() u.DrawLine(Pens.Black, 0, 0, 1, 1))
+        Assert.Throws(Of ArgumentException)(Sub() canvas.DrawLine(Pens.Black, 0, 0, 1, 1))
     End Sub
 
     Private Shared Function FieldOf(form As Form, name As String) As Object
